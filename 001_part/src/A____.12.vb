@@ -7,15 +7,6 @@ Partial Class A_メイン
     '#DOC_START INIファイル情報１１
     '#DOC_END INIファイル情報１１
 
-    '#DOC_START 設定ファイル呼び出ｓ２２
-    'INIファイル書き込み、読み出し
-    ''' <summary>
-    ''' Without Auto this Declare marshals strings as ANSI, while GetPrivateProfileString below uses
-    ''' Auto and so works in Unicode.
-    ''' </summary>
-    Public Declare Function WritePrivateProfileString Lib "KERNEL32.DLL" Alias "WritePrivateProfileString" (ByVal lpAppName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
-    Public Declare Auto Function GetPrivateProfileString Lib "KERNEL32.DLL" Alias "GetPrivateProfileString" (ByVal lpAppName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As System.Text.StringBuilder, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
-    '#DOC_END 設定ファイル呼び出ｓ２２
 
     Private Sub A_メイン_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         ' Nothing happens until gInit is True. Before that, every row keeps its current visibility

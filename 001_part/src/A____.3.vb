@@ -374,11 +374,42 @@ Err_:
             検出条件取得(C検出, T検出文字)
 
             '検出定義文字列生成（必須:1）
-            FT_検出条件.Text = Xm正規表現用文字列生成(T検出文字, C検出, 1)
+            FT_検出条件.Text = str検出条件 & Xm正規表現用文字列生成(T検出文字, C検出, 1)
         End If
 
         '置換コンボボックスの再作成
         共通_置換コンボ生成()
+    End Sub
+
+    '''' <summary>
+    '''' 置換コンボボックスの再作成
+    '''' </summary>
+    Private Sub 共通_置換コンボ生成()
+        Dim 検出() As System.Windows.Forms.ComboBox = {CMB_検出1, CMB_検出2, CMB_検出3, CMB_検出4, CMB_検出5, CMB_検出6, CMB_検出7, CMB_検出8, CMB_検出9, _
+            CMB_検出A, CMB_検出B, CMB_検出C, CMB_検出D, CMB_検出E, CMB_検出F, CMB_検出G, CMB_検出H, CMB_検出I, CMB_検出J, CMB_検出K, CMB_検出L, CMB_検出M, _
+            CMB_検出N, CMB_検出O, CMB_検出P, CMB_検出Q, CMB_検出R, CMB_検出S, CMB_検出T, CMB_検出U, CMB_検出V, CMB_検出W, CMB_検出X, CMB_検出Y, CMB_検出Z}
+        Dim 置換() As System.Windows.Forms.ComboBox = {CMB_置換1, CMB_置換2, CMB_置換3, CMB_置換4, CMB_置換5, CMB_置換6, CMB_置換7, CMB_置換8, CMB_置換9, _
+            CMB_置換A, CMB_置換B, CMB_置換C, CMB_置換D, CMB_置換E, CMB_置換F, CMB_置換G, CMB_置換H, CMB_置換I, CMB_置換J, CMB_置換K, CMB_置換L, CMB_置換M, _
+            CMB_置換N, CMB_置換O, CMB_置換P, CMB_置換Q, CMB_置換R, CMB_置換S, CMB_置換T, CMB_置換U, CMB_置換V, CMB_置換W, CMB_置換X, CMB_置換Y, CMB_置換Z}
+        Dim 項目 As New List(Of String)
+        Dim str置換 As String
+
+        ' 任意の検出条件ごとに "@k：<内容>"（k は 共通_検出条件コンボ制御 と同じ番号）、最後に改行
+        For Each ctl As System.Windows.Forms.ComboBox In 検出
+            If Xm検出_任意(ctl.Text) Then
+                項目.Add("@" & (項目.Count + 1) & "：" & Mid(ctl.Text, InStr(ctl.Text, "：") + 1))
+            End If
+        Next
+        項目.Add("<<改行>>")
+
+        ' 表示していた内容は選択し直し、該当がなければそのまま戻す
+        For Each ctl As System.Windows.Forms.ComboBox In 置換
+            str置換 = ctl.Text
+            ctl.Items.Clear()
+            ctl.Items.AddRange(項目.ToArray())
+            M_共通関数.XmSelCmbEx(ctl, Xmコンボコード取得(str置換))
+            If ctl.SelectedIndex = -1 Then ctl.Text = str置換
+        Next
     End Sub
 
     '''' <summary>

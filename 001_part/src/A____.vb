@@ -12,35 +12,6 @@ Imports System.data.SqlClient
 Partial Friend Class A_メイン
 	Inherits System.Windows.Forms.Form
 
-	' INIファイル出力処理
-	' ・lpAppName:セクション名
-	' ・lpKeyName:項目名
-	' ・lpStr:出力内容
-	' ・lpFileName:出力対象ファイル名
-	' ※戻り値:非0:OK, 0:NG
-	Public Declare Function WritePrivateProfileString Lib "KERNEL32.DLL" _
-	 Alias "WritePrivateProfileString" ( _
-	 ByVal lpAppName As String, _
-	 ByVal lpKeyName As String, _
-	 ByVal lpString As String, _
-	 ByVal lpFileName As String) As Integer
-
-	' INIファイル参照処理
-	' ・lpAppName:セクション名
-	' ・lpKeyName:項目名
-	' ・lpDefault:初期値
-	' ・lpReturnedString:参照結果格納先
-	' ・nSize:バッファの文字数
-	' ・lpFileName:参照対象ファイル名
-	' ※戻り値:lpReturnedStringに入る文字数
-	Public Declare Auto Function GetPrivateProfileString Lib "KERNEL32.DLL" ( _
-		ByVal lpAppName As String, _
-		ByVal lpKeyName As String, _
-		ByVal lpDefault As String, _
-		ByVal lpReturnedString As System.Text.StringBuilder, _
-		ByVal nSize As Integer, _
-		ByVal lpFileName As String) As Integer
-
 	' INIファイル参照処理（INT値）
 	' ・lpAppName:セクション名
 	' ・lpKeyName:項目名
