@@ -8,6 +8,8 @@ Public Class 画面操作
     Public ReadOnly メッセージ As New List(Of String)
     Public ReadOnly 応答 As New Queue(Of String)
     Public パス As String = ""
+    ''' <summary>そのほかの模態画面（設定、バージョン情報）を一度だけ操作する。</summary>
+    Public 画面処理 As Action(Of Form)
     Private WithEvents タイマー As New Timer With {.Interval = 50}
     Private ReadOnly 画面 As New List(Of Form)
 
@@ -24,6 +26,19 @@ Public Class 画面操作
         Return f
     End Function
 
+    ''' <summary>結果一覧（B_置換一覧）を開いて返す。</summary>
+    Friend Function 結果一覧(f As パターン置換.A_メイン) As パターン置換.B_置換一覧
+        f.CB_置換結果一覧.PerformClick()
+        Return Application.OpenForms.OfType(Of パターン置換.B_置換一覧).Single()
+    End Function
+
+    ''' <summary>一時フォルダを作って返す。</summary>
+    Public Shared Function 作業フォルダ() As String
+        Dim d = IO.Path.Combine(IO.Path.GetTempPath(), "ptn" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(d)
+        Return d
+    End Function
+
     Private Sub タイマー_Tick(sender As Object, e As EventArgs) Handles タイマー.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             Select Case f.GetType().Name
@@ -37,6 +52,12 @@ Public Class 画面操作
                     Dim d As Object = 項目(f, "owner")
                     If TypeOf d Is FolderBrowserDialog Then d.SelectedPath = パス Else d.FileName = パス
                     f.DialogResult = DialogResult.OK
+                Case Else
+                    If f.Modal AndAlso 画面処理 IsNot Nothing Then
+                        Dim a = 画面処理
+                        画面処理 = Nothing
+                        a(f)
+                    End If
             End Select
         Next
     End Sub
@@ -48,7 +69,7 @@ Public Class 画面操作
     Public Sub Dispose() Implements IDisposable.Dispose
         タイマー.Stop()
         ' Close は FormClosing で End するので、閉じずに破棄する
-        For Each f In 画面
+        For Each f In 画面.Concat(Application.OpenForms.Cast(Of Form)).ToList()
             f.Dispose()
         Next
     End Sub

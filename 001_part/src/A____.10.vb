@@ -20,7 +20,8 @@ Partial Friend Class A_メイン
                             ByRef C置換() As String, _
                             ByRef C検出() As String, _
                             ByRef Ind置換() As Short, _
-                             ByVal m設定 As _設定) As Integer
+                             ByVal m設定 As _設定, _
+                             ByVal bl文字コード考慮 As Boolean) As Integer
 
         On Error GoTo Err_Exe
 
@@ -67,7 +68,7 @@ Partial Friend Class A_メイン
         FileGet(intFileNo, T)
         FileClose()
 
-        If m設定.文字コード考慮 Then
+        If bl文字コード考慮 Then
 
             strコード言語 = objNonCode.GetCodeName(T)
 
@@ -81,6 +82,10 @@ Partial Friend Class A_メイン
                     strBuf = objNonCode.UNICODE_To_VbUnicode(T)
                 Case "UTF7"
                     strBuf = objNonCode.UTF7_To_VbUnicode(T)
+                Case "EUC"
+                    strBuf = objNonCode.EUC_To_VbUnicode(T)
+                Case "UTF8"
+                    strBuf = objNonCode.UTF8_To_VbUnicode(T)
                 Case Else
                     Dim SR As StreamReader
                     SR = New StreamReader(strファイル名, System.Text.Encoding.Default)
@@ -174,11 +179,7 @@ Err_Return:
                 If Not m設定.説明文 = "" And m設定.コメント追加文章先頭 = True Then strRet = m設定.説明文 & vbCrLf & strRet
             End If
 
-            ' One trailing CrLf is dropped. PrintLine in the plain branch writes it back, while
-            ' the encoded branch writes the text without it.
-            If Strings.Right(strRet, Len(vbCrLf)) = vbCrLf Then strRet = Mid(strRet, 1, Len(strRet) - Len(vbCrLf))
-
-            If m設定.文字コード考慮 Then
+            If bl文字コード考慮 Then
 
                 Select Case strコード言語
 
@@ -203,6 +204,8 @@ Err_Return:
 
             Else
 
+                ' One trailing CrLf is dropped, since PrintLine writes it back.
+                If Strings.Right(strRet, Len(vbCrLf)) = vbCrLf Then strRet = Mid(strRet, 1, Len(strRet) - Len(vbCrLf))
                 intFileNo = CShort(FreeFile())
                 FileOpen(intFileNo, strファイル名, OpenMode.Output)
                 PrintLine(intFileNo, strRet)

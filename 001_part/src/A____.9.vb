@@ -157,7 +157,7 @@ Partial Friend Class A_メイン
                 Case 0  'ファイル指定の時
                     If Me.LT_置換元ファイル一覧.GetItemChecked(nLoop) = True Then
                         StrFile = VB6.GetItemString(LT_置換元ファイル一覧, nLoop) 'ファイル名取得
-                        lngRc = ファイル置換(StrFile, lng置換方法, str検出条件, blStop, T検出文字, C置換, C検出, Ind置換, m設定)
+                        lngRc = ファイル置換(StrFile, lng置換方法, str検出条件, blStop, T検出文字, C置換, C検出, Ind置換, m設定, bl文字コード考慮 Or m設定.文字コード考慮)
                         ' A failing file stops the remaining files, and its code is left in lngRc.
                         If lngRc <> 0 Then Exit For
 

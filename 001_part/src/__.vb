@@ -372,23 +372,23 @@ L0:
                 'このルーチンが数珠繋ぎで呼ばれる為、初期化する
                 setting.初期化()
 
-                setting.説明文 = con_st(58)
+                setting.説明文 = con_st(75)
 
-                setting.空行削除 = IIf(con_st(61) = "True", True, False)
-                setting.ダブルクォーテーション考慮 = IIf(con_st(62) = "True", True, False)
+                setting.空行削除 = IIf(con_st(78) = "True", True, False)
+                setting.ダブルクォーテーション考慮 = IIf(con_st(79) = "True", True, False)
                 ' The global checkbox overrides each rule's own character-code setting.
                 If Ch_文字コード考慮全体.CheckState = CheckState.Checked Then
                     setting.文字コード考慮 = True
                 Else
-                    setting.文字コード考慮 = IIf(con_st(63) = "True", True, False)
+                    setting.文字コード考慮 = IIf(con_st(80) = "True", True, False)
                 End If
-                setting.カッコ考慮 = IIf(con_st(64) = "True", True, False)
-                setting.コメント追加文章先頭 = IIf(con_st(65) = "True", True, False)
-                setting.コメント追加前行 = IIf(con_st(66) = "True", True, False)
-                setting.コメントキー文字 = con_st(67)
-                setting.コメントキー以降処理無 = IIf(con_st(68) = "True", True, False)
-                setting.置換繰返し = IIf(con_st(69) = "True", True, False)
-                setting.コメント追加後ろ = IIf(con_st(70) = "True", True, False)
+                setting.カッコ考慮 = IIf(con_st(81) = "True", True, False)
+                setting.コメント追加文章先頭 = IIf(con_st(82) = "True", True, False)
+                setting.コメント追加前行 = IIf(con_st(83) = "True", True, False)
+                setting.コメントキー文字 = con_st(84)
+                setting.コメントキー以降処理無 = IIf(con_st(85) = "True", True, False)
+                setting.置換繰返し = IIf(con_st(86) = "True", True, False)
+                setting.コメント追加後ろ = IIf(con_st(87) = "True", True, False)
 
                 out_cn = 0
 

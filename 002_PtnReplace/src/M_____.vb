@@ -431,9 +431,10 @@ L0:
                 If ibkStartKey > 0 And ibkEndKey > 0 Then
                     If ibkStartKey < ibkStart And ibkStart < ibkEndKey Then
                         strWk = Mid(内容, (ibkEndKey + 1))
-                        ibkStart = CInt(InStrEx(strWk, Key, 範囲記号, compare) + ibkEndKey)
+                        ibkStart = CInt(InStrEx(strWk, Key, 範囲記号, compare))
+                        If ibkStart > 0 Then ibkStart = ibkStart + ibkEndKey
                     End If
-                Else
+                ElseIf ibkStartKey > 0 Then
                     ibkStart = 0
                 End If
 

@@ -128,9 +128,11 @@ Public Module M_置換処理
         Dim p As New StringBuilder
         Dim i As Integer
 
+        ' 行頭のTABは置換後も残す（グループ p）
         If m設定.先頭 Then
-            p.Append("^")
+            p.Append("^(?<p>")
             If m設定.先頭TAB Then p.Append("\t*")
+            p.Append(")")
         End If
         For i = 1 To 35
             p.Append("(?<r" & i & ">")
@@ -163,7 +165,7 @@ Public Module M_置換処理
             Dim m As Match = パターン.Match(対象, pos)
             If Not m.Success Then Exit Do
 
-            Dim 置換後 As New StringBuilder
+            Dim 置換後 As New StringBuilder(m.Groups("p").Value)
             For i = 1 To 35
                 If Ind置換(i) = -1 Then
                     置換後.Append(C置換(i))
