@@ -1,6 +1,6 @@
 ''' <summary>
 ''' MsgBox とファイル・フォルダダイアログは模態なので、タイマーで閉じる。メッセージは記録し、
-''' ボタンは 応答 の順に押す（空なら先頭のボタン：はい／OK）。ダイアログには パス を入れて OK で閉じる。
+''' ボタンは 応答 の順に押す（空なら先頭のボタン：はい／OK）。ダイアログには パス を入れて OK を押す。
 ''' </summary>
 Public Class 画面操作
     Implements IDisposable
@@ -49,9 +49,12 @@ Public Class 画面操作
                     If 押す Is Nothing Then 押す = f.Controls.OfType(Of Button).First()
                     押す.PerformClick()
                 Case "DialogForm"
-                    Dim d As Object = 項目(f, "owner")
-                    If TypeOf d Is FolderBrowserDialog Then d.SelectedPath = パス Else d.FileName = パス
-                    f.DialogResult = DialogResult.OK
+                    If TypeOf 項目(f, "owner") Is FolderBrowserDialog Then
+                        DirectCast(項目(f, "owner"), FolderBrowserDialog).SelectedPath = パス
+                    Else
+                        f.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = パス
+                    End If
+                    DirectCast(f.AcceptButton, Button).PerformClick()
                 Case Else
                     If f.Modal AndAlso 画面処理 IsNot Nothing Then
                         Dim a = 画面処理
