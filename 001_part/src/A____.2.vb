@@ -12,7 +12,6 @@ Partial Friend Class A_メイン
 		
 		Dim fname, myPath As String
 		Dim myIdx As Integer
-		Dim myMsg As String
 		Dim myHit As Boolean
 		Dim myChk As String
 		
@@ -39,10 +38,8 @@ Partial Friend Class A_メイン
 						If Ch_読込専用は除く.CheckState = System.Windows.Forms.CheckState.Unchecked Or (Ch_読込専用は除く.CheckState = System.Windows.Forms.CheckState.Checked And (GetAttr(myPath & fname) And FileAttribute.ReadOnly) = 0) Then
 							myHit = True
 						End If
-						' The "$" anchors the extension pattern to the end of the file name.
-						myMsg = M_置換処理.Xm正規表現用置換(FT_拡張子.Text) & "$"
 						' A non-empty result counts as a match in the tests below.
-						myChk = M_共通関数.Xm正規表現チェック(myMsg, fname, 1, False, 1)
+						myChk = M_共通関数.Xm拡張子チェック(FT_拡張子.Text, fname)
 						' With Ch_チェックのみ表示 unchecked, every file is listed. With it checked, a
 						' file is listed only if it matches the extension and passes the read-only
 						' filter.

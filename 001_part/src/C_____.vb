@@ -96,15 +96,16 @@ Friend Class C_置換設定
             m設定.コメントキー以降処理無 = False
 		End If
         m設定.条件一覧初期表示ファイル = Me.FT_条件一覧初期表示ファイル.Text
-		' Hide keeps the form instance and m設定 alive, so the same dialog can be shown again with
-		' the saved values.
-		Hide()
+		' Closing a dialog shown with ShowDialog only hides it, so the form instance and m設定 stay
+		' alive and the same dialog can be shown again with the saved values. (Mono leaves the main
+		' form disabled when a dialog ends by Hide.)
+		Close()
 	End Sub
 	
 	Private Sub CB_キャンセル_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CB_キャンセル.Click
 		' Cancel leaves m設定 untouched. The next Activated puts the stored values back into the
 		' controls.
-		Hide()
+		Close()
 	End Sub
 	
 	''' <summary>
