@@ -295,7 +295,6 @@ Partial Class A_メイン
 		Me.CB_条件一覧_確認.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
 		Me.CB_条件一覧_確認.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
 		Me.CB_条件一覧_確認.Cursor = System.Windows.Forms.Cursors.Default
-		Me.CB_条件一覧_確認.Enabled = False
 		Me.CB_条件一覧_確認.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.CB_条件一覧_確認.Location = New System.Drawing.Point(496, 31)
 		Me.CB_条件一覧_確認.Name = "CB_条件一覧_確認"
@@ -310,7 +309,6 @@ Partial Class A_メイン
 		Me.CB_条件一覧_上から実行.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
 		Me.CB_条件一覧_上から実行.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer), CType(CType(192, Byte), Integer))
 		Me.CB_条件一覧_上から実行.Cursor = System.Windows.Forms.Cursors.Default
-		Me.CB_条件一覧_上から実行.Enabled = False
 		Me.CB_条件一覧_上から実行.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.CB_条件一覧_上から実行.Location = New System.Drawing.Point(496, 0)
 		Me.CB_条件一覧_上から実行.Name = "CB_条件一覧_上から実行"
@@ -325,7 +323,6 @@ Partial Class A_メイン
 		Me.CB_条件一覧_全削除.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
 		Me.CB_条件一覧_全削除.BackColor = System.Drawing.Color.Yellow
 		Me.CB_条件一覧_全削除.Cursor = System.Windows.Forms.Cursors.Default
-		Me.CB_条件一覧_全削除.Enabled = False
 		Me.CB_条件一覧_全削除.Font = New System.Drawing.Font("MS UI Gothic", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
 		Me.CB_条件一覧_全削除.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.CB_条件一覧_全削除.Location = New System.Drawing.Point(549, 143)
@@ -341,7 +338,6 @@ Partial Class A_メイン
 		Me.CB_条件一覧_保存.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
 		Me.CB_条件一覧_保存.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
 		Me.CB_条件一覧_保存.Cursor = System.Windows.Forms.Cursors.Default
-		Me.CB_条件一覧_保存.Enabled = False
 		Me.CB_条件一覧_保存.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.CB_条件一覧_保存.Location = New System.Drawing.Point(496, 62)
 		Me.CB_条件一覧_保存.Name = "CB_条件一覧_保存"
@@ -356,7 +352,6 @@ Partial Class A_メイン
 		Me.CB_条件一覧_全解除.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
 		Me.CB_条件一覧_全解除.BackColor = System.Drawing.Color.Yellow
 		Me.CB_条件一覧_全解除.Cursor = System.Windows.Forms.Cursors.Default
-		Me.CB_条件一覧_全解除.Enabled = False
 		Me.CB_条件一覧_全解除.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.CB_条件一覧_全解除.Location = New System.Drawing.Point(549, 170)
 		Me.CB_条件一覧_全解除.Name = "CB_条件一覧_全解除"
@@ -371,7 +366,6 @@ Partial Class A_メイン
 		Me.CB_条件一覧_全選択.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
 		Me.CB_条件一覧_全選択.BackColor = System.Drawing.Color.Yellow
 		Me.CB_条件一覧_全選択.Cursor = System.Windows.Forms.Cursors.Default
-		Me.CB_条件一覧_全選択.Enabled = False
 		Me.CB_条件一覧_全選択.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.CB_条件一覧_全選択.Location = New System.Drawing.Point(496, 170)
 		Me.CB_条件一覧_全選択.Name = "CB_条件一覧_全選択"
@@ -386,7 +380,6 @@ Partial Class A_メイン
 		Me.CB_条件一覧_削除.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
 		Me.CB_条件一覧_削除.BackColor = System.Drawing.Color.Yellow
 		Me.CB_条件一覧_削除.Cursor = System.Windows.Forms.Cursors.Default
-		Me.CB_条件一覧_削除.Enabled = False
 		Me.CB_条件一覧_削除.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.CB_条件一覧_削除.Location = New System.Drawing.Point(496, 143)
 		Me.CB_条件一覧_削除.Name = "CB_条件一覧_削除"
@@ -401,7 +394,6 @@ Partial Class A_メイン
 		Me.CB_条件一覧_下へ.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
 		Me.CB_条件一覧_下へ.BackColor = System.Drawing.Color.Yellow
 		Me.CB_条件一覧_下へ.Cursor = System.Windows.Forms.Cursors.Default
-		Me.CB_条件一覧_下へ.Enabled = False
 		Me.CB_条件一覧_下へ.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.CB_条件一覧_下へ.Location = New System.Drawing.Point(549, 116)
 		Me.CB_条件一覧_下へ.Name = "CB_条件一覧_下へ"
@@ -416,7 +408,6 @@ Partial Class A_メイン
 		Me.CB_条件一覧_上へ.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
 		Me.CB_条件一覧_上へ.BackColor = System.Drawing.Color.Yellow
 		Me.CB_条件一覧_上へ.Cursor = System.Windows.Forms.Cursors.Default
-		Me.CB_条件一覧_上へ.Enabled = False
 		Me.CB_条件一覧_上へ.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.CB_条件一覧_上へ.Location = New System.Drawing.Point(496, 116)
 		Me.CB_条件一覧_上へ.Name = "CB_条件一覧_上へ"
@@ -431,7 +422,6 @@ Partial Class A_メイン
 		Me.CB_条件一覧_読込.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
 		Me.CB_条件一覧_読込.BackColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
 		Me.CB_条件一覧_読込.Cursor = System.Windows.Forms.Cursors.Default
-		Me.CB_条件一覧_読込.Enabled = False
 		Me.CB_条件一覧_読込.ForeColor = System.Drawing.SystemColors.ControlText
 		Me.CB_条件一覧_読込.Location = New System.Drawing.Point(496, 87)
 		Me.CB_条件一覧_読込.Name = "CB_条件一覧_読込"
