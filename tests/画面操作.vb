@@ -59,6 +59,8 @@ Public Class 画面操作
                     If f.Modal AndAlso 画面処理 IsNot Nothing Then
                         Dim a = 画面処理
                         画面処理 = Nothing
+                        ' ウィンドウマネージャのない Xvfb では Activated が起きないので、起こしてから操作する
+                        GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, {EventArgs.Empty})
                         a(f)
                     End If
             End Select

@@ -59,8 +59,27 @@ Public Class 置換テスト
         f.CB_置換.PerformClick()
         Assert.Equal("one" & vbCrLf & "2" & vbCrLf, File.ReadAllText(Path.Combine(d, "a.txt")))
         Assert.Equal({"a.txt"}, Directory.GetFiles(d).Select(Function(p) Path.GetFileName(p)))
+        Assert.Empty(f.LT_置換元ファイル一覧.CheckedItems)
         Dim 一覧 = 操作.結果一覧(f).FG_置換一覧.Rows(0)
         Assert.Equal({d & "\a.txt", "2", "two", "2"}, {1, 2, 3, 4}.Select(Function(c) CStr(一覧.Cells(c).Value)))
+    End Sub
+
+    <Fact>
+    Public Sub 置換テストはファイルを変えずに結果を出しチェックそのままで選択が残る()
+        Dim d = 画面操作.作業フォルダ()
+        File.WriteAllText(Path.Combine(d, "a.txt"), "two")
+        f.FT_置換元.Text = d
+        f.FT_拡張子.Text = "txt"
+        f.CB_ファイル検索.PerformClick()
+        f.Ch_置換テスト.Checked = True
+        f.Ch_チェックそのまま.Checked = True
+        f.TXT_検出文字1.Text = "two"
+        f.CMB_置換1.Text = "2"
+        f.CB_置換.PerformClick()
+        Assert.Equal("two", File.ReadAllText(Path.Combine(d, "a.txt")))
+        Assert.Single(Directory.GetFiles(d))
+        Assert.Equal("2", 操作.結果一覧(f).FG_置換一覧.Rows(0).Cells(4).Value)
+        Assert.Single(f.LT_置換元ファイル一覧.CheckedItems)
     End Sub
 
     ' ---- Xm置換方法ごと を直接呼ぶ（行ごとの設定） ----
