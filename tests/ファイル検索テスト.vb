@@ -42,7 +42,8 @@ Public Class ファイル検索テスト
         Assert.Equal({"a.txt", "sub/d.txt"}, 一覧(True))
         f.Ch_チェックのみ表示.Checked = True
         f.Ch_サブフォルダ.Checked = False
-        f.CB_ファイル検索.PerformClick()
+        ' FT_置換元 で Enter
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f.FT_置換元, {New KeyEventArgs(Keys.Return)})
         Assert.Equal({"a.txt"}, 一覧())
     End Sub
 
