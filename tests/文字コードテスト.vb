@@ -14,12 +14,7 @@ Public Class 文字コードテスト
         For Each c In 文字コード
             File.WriteAllBytes(Path.Combine(d, c & ".txt"), 符号化(c, 文章))
         Next
-        f.FT_置換元.Text = d
-        f.FT_拡張子.Text = "txt"
-        f.CB_ファイル検索.PerformClick()
-        f.TXT_検出文字1.Text = "abc"
-        f.CMB_置換1.Text = "xyz"
-        f.CB_置換.PerformClick()
+        画面操作.ファイル置換(f, d, "abc", "xyz")
         For Each c In 文字コード
             Assert.Equal(符号化(c, 文章.Replace("abc", "xyz")), File.ReadAllBytes(Path.Combine(d, c & ".txt")))
         Next

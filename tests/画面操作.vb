@@ -32,6 +32,16 @@ Public Class 画面操作
         Return Application.OpenForms.OfType(Of パターン置換.B_置換一覧).Single()
     End Function
 
+    ''' <summary>フォルダの .txt を検索し、1行目の条件でファイルを置換する。</summary>
+    Friend Shared Sub ファイル置換(f As パターン置換.A_メイン, フォルダ As String, 検出 As String, 置換 As String)
+        f.FT_置換元.Text = フォルダ
+        f.FT_拡張子.Text = "txt"
+        f.CB_ファイル検索.PerformClick()
+        f.TXT_検出文字1.Text = 検出
+        f.CMB_置換1.Text = 置換
+        f.CB_置換.PerformClick()
+    End Sub
+
     ''' <summary>一時フォルダを作って返す。</summary>
     Public Shared Function 作業フォルダ() As String
         Dim d = IO.Path.Combine(IO.Path.GetTempPath(), "ptn" & Guid.NewGuid().ToString("N"))

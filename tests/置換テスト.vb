@@ -51,12 +51,7 @@ Public Class 置換テスト
     Public Sub ファイル置換はチェックしたファイルを書き換えて結果一覧に載せる()
         Dim d = 画面操作.作業フォルダ()
         File.WriteAllText(Path.Combine(d, "a.txt"), "one" & vbCrLf & "two" & vbCrLf)
-        f.FT_置換元.Text = d
-        f.FT_拡張子.Text = "txt"
-        f.CB_ファイル検索.PerformClick()
-        f.TXT_検出文字1.Text = "two"
-        f.CMB_置換1.Text = "2"
-        f.CB_置換.PerformClick()
+        画面操作.ファイル置換(f, d, "two", "2")
         Assert.Equal("one" & vbCrLf & "2" & vbCrLf, File.ReadAllText(Path.Combine(d, "a.txt")))
         Assert.Equal({"a.txt"}, Directory.GetFiles(d).Select(Function(p) Path.GetFileName(p)))
         Assert.Empty(f.LT_置換元ファイル一覧.CheckedItems)
@@ -68,14 +63,9 @@ Public Class 置換テスト
     Public Sub 置換テストはファイルを変えずに結果を出しチェックそのままで選択が残る()
         Dim d = 画面操作.作業フォルダ()
         File.WriteAllText(Path.Combine(d, "a.txt"), "two")
-        f.FT_置換元.Text = d
-        f.FT_拡張子.Text = "txt"
-        f.CB_ファイル検索.PerformClick()
         f.Ch_置換テスト.Checked = True
         f.Ch_チェックそのまま.Checked = True
-        f.TXT_検出文字1.Text = "two"
-        f.CMB_置換1.Text = "2"
-        f.CB_置換.PerformClick()
+        画面操作.ファイル置換(f, d, "two", "2")
         Assert.Equal("two", File.ReadAllText(Path.Combine(d, "a.txt")))
         Assert.Single(Directory.GetFiles(d))
         Assert.Equal("2", 操作.結果一覧(f).FG_置換一覧.Rows(0).Cells(4).Value)
