@@ -9,7 +9,7 @@ Public Class ファイル検索テスト
     Private ReadOnly d As String = 画面操作.作業フォルダ()
 
     Public Sub New()
-        For Each 名前 In {"a.txt", "b.vb", "c.log", "old.txt", "ro.txt", "sub/d.txt"}
+        For Each 名前 In {"a.txt", "b.vb", "c.log", "old.txt", "ro.txt", "sub/d.txt", "sub/deep/x.txt"}
             Directory.CreateDirectory(Path.GetDirectoryName(Path.Combine(d, 名前)))
             File.WriteAllText(Path.Combine(d, 名前), "x")
         Next
@@ -22,24 +22,24 @@ Public Class ファイル検索テスト
     End Function
 
     <Fact>
-    Public Sub フォルダのファイルを一覧にし拡張子の合うものをチェックする()
+    Public Sub フォルダのファイルを一覧にし拡張子の合うものを除外を除いてチェックする()
         操作.パス = d
-        f.FT_拡張子.Text = "txt, vb"
+        f.FT_拡張子.Text = "txt, vb, ^old.txt"
         f.FCM_置換元.PerformClick()
         Assert.Equal(d, f.FT_置換元.Text)
         Assert.Equal({"a.txt", "b.vb", "c.log", "old.txt", "ro.txt"}, 一覧())
-        Assert.Equal({"a.txt", "b.vb", "old.txt", "ro.txt"}, 一覧(True))
+        Assert.Equal({"a.txt", "b.vb", "ro.txt"}, 一覧(True))
     End Sub
 
     <Fact>
-    Public Sub 除外とサブフォルダとチェックのみ表示と読込専用()
+    Public Sub 除外と下の階層までのサブフォルダとチェックのみ表示と読込専用()
         f.FT_置換元.Text = d
         f.FT_拡張子.Text = "txt,^old.txt"
         f.Ch_サブフォルダ.Checked = True
         f.Ch_読込専用は除く.Checked = True
         f.CB_ファイル検索.PerformClick()
-        Assert.Equal({"a.txt", "b.vb", "c.log", "old.txt", "ro.txt", "sub/d.txt"}, 一覧())
-        Assert.Equal({"a.txt", "sub/d.txt"}, 一覧(True))
+        Assert.Equal({"a.txt", "b.vb", "c.log", "old.txt", "ro.txt", "sub/d.txt", "sub/deep/x.txt"}, 一覧())
+        Assert.Equal({"a.txt", "sub/d.txt", "sub/deep/x.txt"}, 一覧(True))
         f.Ch_チェックのみ表示.Checked = True
         f.Ch_サブフォルダ.Checked = False
         ' FT_置換元 で Enter

@@ -92,7 +92,7 @@ Public Class 条件一覧テスト
         Assert.Equal(f.Height - 146, f.P_条件一覧M.Height)
         Assert.Equal(-2, f.P_条件一覧M.Left)
         f.CB_条件一覧_条件表示.PerformClick()
-        Assert.Equal(-605, f.P_条件一覧M.Left)
+        Assert.InRange(f.P_条件一覧M.Right, 1, f.PointToClient(f.CMB_検出1.PointToScreen(Drawing.Point.Empty)).X - 1)
         Assert.False(f.P_条件一覧.Enabled)
     End Sub
 
@@ -120,6 +120,23 @@ Public Class 条件一覧テスト
     End Sub
 
     <Fact>
+    Public Sub 上から実行は行の行頭からの設定も使う()
+        操作.画面処理 = Sub(d)
+                        DirectCast(d, パターン置換.C_置換設定).Ch_先頭考慮.Checked = True
+                        DirectCast(d, パターン置換.C_置換設定).CB_OK.PerformClick()
+                    End Sub
+        f.CB_置換設定.PerformClick()
+        f.CMB_置換方法.SelectedIndex = 2
+        f.FT_検出条件.Text = "foo"
+        追加("r1", "foo", "BAR")
+        f.SST_出力.SelectedIndex = 1
+        f.FT_表示.Text = "foo foo"
+        f.CB_条件一覧_全選択.PerformClick()
+        f.CB_条件一覧_上から実行.PerformClick()
+        Assert.Equal("BAR foo", f.FT_表示.Text)
+    End Sub
+
+    <Fact>
     Public Sub 中断すると残りの行と選択が残る()
         追加("r1", "x", "y")
         f.SST_出力.SelectedIndex = 1
@@ -135,6 +152,9 @@ Public Class 条件一覧テスト
         Assert.Equal("y", 行.First())
         Assert.Equal("x", 行.Last())
         Assert.Equal({"〆"}, 列(1))
+        選択(0)
+        発生("OnClick")
+        Assert.Equal({""}, 列(1))
     End Sub
 
     <Fact>

@@ -35,6 +35,16 @@ Public Class 置換テスト
     End Sub
 
     <Fact>
+    Public Sub 方法2と3は検出条件が正規表現でなければ止める()
+        f.CMB_置換方法.SelectedIndex = 2
+        f.TXT_検出文字1.Text = "a"
+        f.CMB_置換1.Text = "b"
+        f.FT_検出条件.Text = "a("
+        Assert.Equal("a(", 文章置換("a("))
+        Assert.Equal({"正規表現に不備があります。"}, 操作.メッセージ)
+    End Sub
+
+    <Fact>
     Public Sub 方法3はパターンの行ごとに置換を組み立てる()
         f.CMB_置換方法.SelectedIndex = 2
         f.TXT_検出文字1.Text = "foo("
@@ -57,6 +67,16 @@ Public Class 置換テスト
         Assert.Empty(f.LT_置換元ファイル一覧.CheckedItems)
         Dim 一覧 = 操作.結果一覧(f).FG_置換一覧.Rows(0)
         Assert.Equal({d & "\a.txt", "2", "two", "2"}, {1, 2, 3, 4}.Select(Function(c) CStr(一覧.Cells(c).Value)))
+    End Sub
+
+    <Fact>
+    Public Sub ファイル置換は改行で終わらないファイルやLFだけのファイルの終わりを変えない()
+        Dim d = 画面操作.作業フォルダ()
+        File.WriteAllText(Path.Combine(d, "lf.txt"), "one" & vbLf & "two" & vbLf)
+        File.WriteAllText(Path.Combine(d, "no.txt"), "one" & vbCrLf & "two")
+        画面操作.ファイル置換(f, d, "two", "2")
+        Assert.Equal("one" & vbLf & "2" & vbLf, File.ReadAllText(Path.Combine(d, "lf.txt")))
+        Assert.Equal("one" & vbCrLf & "2", File.ReadAllText(Path.Combine(d, "no.txt")))
     End Sub
 
     <Fact>

@@ -204,11 +204,10 @@ Err_Return:
 
             Else
 
-                ' One trailing CrLf is dropped, since PrintLine writes it back.
-                If Strings.Right(strRet, Len(vbCrLf)) = vbCrLf Then strRet = Mid(strRet, 1, Len(strRet) - Len(vbCrLf))
+                ' Print adds no line break, so the text keeps its own ending.
                 intFileNo = CShort(FreeFile())
                 FileOpen(intFileNo, strファイル名, OpenMode.Output)
-                PrintLine(intFileNo, strRet)
+                Print(intFileNo, strRet)
                 FileClose(intFileNo)
 
             End If

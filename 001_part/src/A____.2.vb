@@ -60,6 +60,7 @@ Partial Friend Class A_メイン
 				' Dir(path) call.
 				fname = Dir()
 			Loop 
+			Call XmFolderSearch(myDir)
 		Next myDir
 		
 	End Sub

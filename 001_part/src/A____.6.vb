@@ -467,6 +467,8 @@ ErrorHandler:
 
         objNonCode = New modCodeClass
 
+        ' The panel scales with the font, so only the 条件表示 bar stays in view when hidden.
+        g一覧_非表示 = g一覧_表示 - CB_条件一覧_条件表示.Left
         Call 初期化()
 
         '''' iniファイル読込

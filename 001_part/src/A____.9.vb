@@ -115,7 +115,7 @@ Partial Friend Class A_メイン
                 Exit Function
             Else
                 On Error GoTo エラー2
-                strData = Xm正規表現チェック(str検出条件, "", 1, False, 1)
+                strData = New System.Text.RegularExpressions.Regex(str検出条件).ToString()
                 GoTo 正規表現OK
 エラー2:
                 MsgBox("正規表現に不備があります。", , "mod置換処理")

@@ -49,9 +49,8 @@ Friend Class B_置換一覧
         End If
 
         If Err.Number = 0 Then
-            ' The path is trimmed and lowercased, so the file name and the message show it in
-            ' lower case.
-            sFile = LCase(Trim(FCGX_OUTSave.FileName))
+            ' The path is trimmed, and the file name and the message keep it as chosen.
+            sFile = Trim(FCGX_OUTSave.FileName)
         Else
             If Err.Number = 32755 Then
                 On Error GoTo 0

@@ -210,7 +210,7 @@ Friend Class C_置換設定
     ''' With no comment key there is nothing to stop at, so the "no replacement after key" option is
     ''' disabled and cleared.
     ''' </summary>
-    Private Sub CMB_コメントキー文字_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMB_コメントキー文字.TextChanged
+    Private Sub CMB_コメントキー文字_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CMB_コメントキー文字.TextChanged, CMB_コメントキー文字.SelectedIndexChanged, CMB_コメントキー文字.TextUpdate
         If Me.CMB_コメントキー文字.Text = "" Then
             Me.Ch_コメントキー以降処理無.Enabled = False
             Me.Ch_コメントキー以降処理無.CheckState = Windows.Forms.CheckState.Unchecked

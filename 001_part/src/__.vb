@@ -373,6 +373,8 @@ L0:
                 setting.初期化()
 
                 setting.説明文 = con_st(75)
+                setting.先頭 = IIf(con_st(76) = "True", True, False)
+                setting.先頭TAB = IIf(con_st(77) = "True", True, False)
 
                 setting.空行削除 = IIf(con_st(78) = "True", True, False)
                 setting.ダブルクォーテーション考慮 = IIf(con_st(79) = "True", True, False)
@@ -424,6 +426,7 @@ L0:
 
         If gblStop Then
             FG_条件一覧_ClickEvent(FG_条件一覧, New System.EventArgs())
+            gblStop = False
         End If
 
         CB_条件一覧_中断.Visible = False

@@ -34,9 +34,9 @@ Public Module M_共通関数
         Try
             arry拡張子 = VB.Split(拡張子, ",")  '拡張子の内容を要素にコピー
             For Each 拡張子１ As String In arry拡張子    '順番にチェック
-                If VB.Left(拡張子１, 1) = "^" And Len(拡張子１) > 1 Then
+                If VB.Left(VB.Trim(拡張子１), 1) = "^" And Len(VB.Trim(拡張子１)) > 1 Then
                     境界型 = True 'True:拡張子全てが条件を満たす場合のみ
-                    正規表現_開始phrase = Xm正規表現用置換(VB.Mid(拡張子１, 2)) & "$"
+                    正規表現_開始phrase = Xm正規表現用置換(VB.Mid(VB.Trim(拡張子１), 2)) & "$"
                 Else
                     境界型 = False  'False:一つでも拡張子が該当する場合
                     If str検出文字 = "" Then
