@@ -96,9 +96,10 @@ Public Class 条件一覧テスト
         Assert.False(f.P_条件一覧.Enabled)
     End Sub
 
-    Private Sub 空行削除(する As Boolean)
+    ''' <summary>設定画面で 欄 のチェックを する にして OK を押す。</summary>
+    Private Sub 設定(欄 As Func(Of パターン置換.C_置換設定, CheckBox), する As Boolean)
         操作.画面処理 = Sub(d)
-                        DirectCast(d, パターン置換.C_置換設定).Ch_空欄削除.Checked = する
+                        欄(DirectCast(d, パターン置換.C_置換設定)).Checked = する
                         DirectCast(d, パターン置換.C_置換設定).CB_OK.PerformClick()
                     End Sub
         f.CB_置換設定.PerformClick()
@@ -106,9 +107,9 @@ Public Class 条件一覧テスト
 
     <Fact>
     Public Sub 上から実行は選んだ行をそれぞれの設定で実行する()
-        空行削除(True)
+        設定(Function(c) c.Ch_空欄削除, True)
         追加("r1", "x", "")
-        空行削除(False)
+        設定(Function(c) c.Ch_空欄削除, False)
         追加("r2", "y", "")
         f.SST_出力.SelectedIndex = 1
         f.FT_表示.Text = "a" & vbCrLf & "x" & vbCrLf & "y" & vbCrLf & "b"
@@ -121,11 +122,7 @@ Public Class 条件一覧テスト
 
     <Fact>
     Public Sub 上から実行は行の行頭からの設定も使う()
-        操作.画面処理 = Sub(d)
-                        DirectCast(d, パターン置換.C_置換設定).Ch_先頭考慮.Checked = True
-                        DirectCast(d, パターン置換.C_置換設定).CB_OK.PerformClick()
-                    End Sub
-        f.CB_置換設定.PerformClick()
+        設定(Function(c) c.Ch_先頭考慮, True)
         f.CMB_置換方法.SelectedIndex = 2
         f.FT_検出条件.Text = "foo"
         追加("r1", "foo", "BAR")
