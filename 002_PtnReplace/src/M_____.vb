@@ -318,7 +318,7 @@ L0:
         strShell処理 = "cmd.exe /c " & shell内容
 
 
-        lngHwnd = Shell(strShell処理, 0)
+        lngHwnd = Shell(strShell処理, 0, True)
 
         Do
             lngRetCd = IsWindow(lngHwnd)
@@ -450,7 +450,8 @@ L0:
 
         strWk = Replace(Expression, Find, Replacement, Compare:=CompareMethod.Text)
 
-        If InStr(strWk, Find) > 0 Then   '１度置換して見つかった場合は再帰処理
+        '１度置換して見つかった場合は再帰処理（置換文字列が検索文字列を含む場合は終わらないので１度だけ）
+        If InStr(strWk, Find) > 0 And InStr(Replacement, Find) = 0 Then
             strWk = ReplaceEx(strWk, Find, Replacement)
         End If
 
@@ -502,6 +503,8 @@ L0:
                 retstr = obj("MacAddress")
             End If
         Next obj
+        queryCol1.Dispose()
+        query1.Dispose()
         Return retstr
 
     End Function

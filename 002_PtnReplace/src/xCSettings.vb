@@ -99,12 +99,13 @@ Public Class xCSettings
         Try
             Dim bf As New System.Runtime.Serialization.Formatters.Binary.BinaryFormatter
             System.IO.Directory.CreateDirectory(System.IO.Path.GetDirectoryName(mfileName))
-            Dim fs As New IO.FileStream(mfileName, IO.FileMode.Create)
-            If info Is Nothing Then
-                info = New PtnReplace.xCSettings
-            End If
-            bf.Serialize(fs, info)
-            fs.Close()
+            Using fs As New IO.FileStream(mfileName, IO.FileMode.Create)
+                If info Is Nothing Then
+                    info = New PtnReplace.xCSettings
+                End If
+                bf.Serialize(fs, info)
+                fs.Close()
+            End Using
             bRet = True
         Catch ex As Exception
         End Try
