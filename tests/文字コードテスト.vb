@@ -8,7 +8,7 @@ Public Class 文字コードテスト
     Private ReadOnly 操作 As New 画面操作
     Private ReadOnly f As パターン置換.A_メイン = 操作.起動()
     Private ReadOnly d As String = 画面操作.作業フォルダ()
-    Private Const 文章 As String = "日本語のテキスト abc" & vbCrLf & "二行目です" & vbCrLf
+    Private Const 文章 As String = "日本語のテキスト abc Ａヾ" & vbCrLf & "二行目です" & vbCrLf
 
     Private Sub ファイル置換(ParamArray 文字コード As String())
         For Each c In 文字コード

@@ -50,6 +50,12 @@ Public Class 条件一覧テスト
         f.CB_条件一覧_下へ.PerformClick()
         Assert.Equal({"r1", "r2", "r3"}, 列(2))
         Assert.Equal({"1", "2", "3"}, 列(0))
+        ' 選択のない行（Ctrl+クリックで外した）では 更新・上へ・下へ は何もしない
+        f.FG_条件一覧.ClearSelection()
+        f.CB_条件一覧更新.PerformClick()
+        f.CB_条件一覧_上へ.PerformClick()
+        f.CB_条件一覧_下へ.PerformClick()
+        Assert.Equal({"r1", "r2", "r3"}, 列(2))
         選択(1)
         f.FT_置換概要.Text = "r2"
         f.TXT_検出文字1.Text = "bb"
@@ -114,6 +120,7 @@ Public Class 条件一覧テスト
         f.SST_出力.SelectedIndex = 1
         f.FT_表示.Text = "a" & vbCrLf & "x" & vbCrLf & "y" & vbCrLf & "b"
         f.CB_条件一覧_全選択.PerformClick()
+        f.FG_条件一覧.ClearSelection()
         f.CB_条件一覧_上から実行.PerformClick()
         Assert.Equal("a" & vbCrLf & vbCrLf & "b", f.FT_表示.Text)
         Assert.Equal({"", ""}, 列(1))

@@ -32,6 +32,8 @@ Public Class 画面テスト
                         Dim c = DirectCast(d, パターン置換.C_置換設定)
                         c.FT_説明文.Text = "//x"
                         c.Ch_置換繰返し.Checked = True
+                        ' ファイル選択ダイアログを閉じると設定画面がまた Activated になる
+                        GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
                         c.CB_OK.PerformClick()
                     End Sub
         f.CB_置換設定.PerformClick()

@@ -80,6 +80,16 @@ Public Class 置換テスト
     End Sub
 
     <Fact>
+    Public Sub ファイル置換の検出条件は否定の文字クラスとCRLFの行末もそのまま使う()
+        Dim d = 画面操作.作業フォルダ()
+        File.WriteAllText(Path.Combine(d, "a.txt"), "ax" & vbCrLf & "bx" & vbCrLf & "end" & vbCrLf)
+        f.CMB_置換方法.SelectedIndex = 1
+        f.FT_検出条件.Text = "^[^b]x$"
+        画面操作.ファイル置換(f, d, "x", "y")
+        Assert.Equal("ay" & vbCrLf & "bx" & vbCrLf & "end" & vbCrLf, File.ReadAllText(Path.Combine(d, "a.txt")))
+    End Sub
+
+    <Fact>
     Public Sub 置換テストはファイルを変えずに結果を出しチェックそのままで選択が残る()
         Dim d = 画面操作.作業フォルダ()
         File.WriteAllText(Path.Combine(d, "a.txt"), "two")

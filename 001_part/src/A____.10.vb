@@ -119,9 +119,10 @@ Partial Friend Class A_メイン
         If lng置換方法 = 2 Or lng置換方法 = 3 Then
             Dim str検出 As String
             str検出 = ""
-            ' The probe runs against the whole buffer, with every "^" removed from the pattern.
-            str検出 = Replace(str検出条件, "^", "")
-            If M_共通関数.Xm正規表現チェック(str検出, strBuf, 1, False, 1) = "" Then
+            ' The probe runs against the whole buffer with LF line breaks, where "(?m)" lets "^"
+            ' and "$" match at each line as they do in the line-by-line replacement.
+            str検出 = "(?m)" & str検出条件
+            If M_共通関数.Xm正規表現チェック(str検出, Replace(strBuf, vbCrLf, vbLf), 1, False, 1) = "" Then
                 blShori = False
             End If
         End If

@@ -174,9 +174,10 @@ Partial Class A_メイン
     End Sub
 
     Private Sub ﾊﾞｰｼﾞｮﾝ情報Menu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ﾊﾞｰｼﾞｮﾝ情報Menu.Click
-        ' A new dialog is built on each click and shown modally.
+        ' A new dialog is built on each click, shown modally and then disposed.
         Dim FABOUT As New frmAbout
         FABOUT.ShowDialog()
+        FABOUT.Dispose()
     End Sub
 
     Private Sub FT_表示_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FT_表示.TextChanged

@@ -386,9 +386,9 @@ Partial Class A_メイン
         ' Only the exact text "1" turns the option on. Any other value, including the empty string
         ' the writer stores when the box is unchecked, turns it off.
         If buf.ToString() = "1" Then
-            gINI情報.ListViewFix = True
+            sINI情報.ListViewFix = True
         Else
-            gINI情報.ListViewFix = False
+            sINI情報.ListViewFix = False
         End If
         ' The results from GetPrivateProfileString are never checked. A missing file or missing
         ' keys still ends here with True, and the defaults are used.

@@ -436,8 +436,9 @@ Partial Friend Class A_メイン
 		' If the user chose to continue with a different field count, this pads or truncates the
 		' array to exactly 90 fields. That keeps the indexing below in range.
 		ReDim Preserve myArray(89)
-		' The target row is the row of the first selected cell, so at least one cell must be
-		' selected.
+		' The target row is the row of the first selected cell. With no cell selected nothing is
+		' updated.
+		If FG_条件一覧.SelectedCells.Count = 0 Then Exit Sub
 		myRow = FG_条件一覧.SelectedCells.Item(0).RowIndex
 		If FG_条件一覧.Rows(myRow).Cells(2).Value & "" <> myArray(0) Then
 			If MsgBox("更新先と置換概要に違いがあります。更新先の行が正しいか確認してください。" & vbCrLf & "処理を続行しますか？", vbYesNo, Me.Text) <> vbYes Then

@@ -243,9 +243,11 @@ Partial Friend Class A_メイン
 		
 err_Renamed: 
 		' Error 32755 is suppressed. Every other error shows its description with the form title.
+		' A file left open by a failed write is then closed.
 		If Err.Number <> 32755 Then
 			MsgBox("エラー情報：" & Err.Description, MsgBoxStyle.OkOnly, Me.Text)
 		End If
+		If IntBuffer > 0 Then FileClose(IntBuffer)
 	End Sub
 	
 	

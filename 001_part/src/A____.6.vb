@@ -508,6 +508,8 @@ ErrorHandler:
                     sr.Dispose()
                     sr = Nothing
 
+                    ' A last line without a line break is counted in as well.
+                    If Trim(Rec_work2(UBoundOPT)) <> "" Then UBoundOPT = UBoundOPT + 1
                     If Trim(Rec_work2(UBoundOPT - 1)) = "" Then
                         UBoundOPT = UBoundOPT - 1
                     End If

@@ -411,7 +411,7 @@ Partial Friend Class A_メイン
 			'別ファイルに検索・置換条件書き込み
 			strINIファイル = My.Application.Info.DirectoryPath & "\" & G_終了時条件FILE
 			' OpenMode.Output replaces the whole file with the current conditions. A write error
-			' is ignored, and the file number is still closed.
+			' is shown, and the file number is still closed.
 			If Ch_終了時条件保持.Checked = True Then
 				str現在条件 = ""
 				条件取得(str現在条件)
@@ -420,14 +420,14 @@ Partial Friend Class A_メイン
 					FileOpen(_FreeFileNo, strINIファイル, OpenMode.Output)
 					PrintLine(_FreeFileNo, str現在条件)
 				Catch excp1
-					
+					MsgBox("エラー情報：" & excp1.Message, MsgBoxStyle.OkOnly, Me.Text)
 				Finally
 					FileClose(_FreeFileNo)
 				End Try
 			Else
 				' File.Delete raises no error when the file does not exist. Any other exception in
-				' this Try skips the remaining steps, and the form still closes unless Cancel was
-				' set.
+				' this Try is shown and skips the remaining steps, and the form still closes unless
+				' Cancel was set.
 				System.IO.File.Delete(strINIファイル)
 			End If
 			
@@ -440,10 +440,10 @@ Partial Friend Class A_メイン
 			'ファイルを閉じる
 			End
 		Catch excp As Exception
-			
+			MsgBox("エラー情報：" & excp.Message, MsgBoxStyle.OkOnly, Me.Text)
 		Finally
-			' eventArgs.Cancel is written back only here, so the Exit Sub paths above and a
-			' swallowed exception all still pass the user's choice to the form.
+			' eventArgs.Cancel is written back only here, so the Exit Sub paths above and an
+			' exception all still pass the user's choice to the form.
 			eventArgs.Cancel = Cancel
 		End Try
 	End Sub

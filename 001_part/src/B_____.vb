@@ -81,6 +81,8 @@ Friend Class B_置換一覧
         Exit Sub
 Err_:
         MsgBox("エラー情報：" & Err.Description, MsgBoxStyle.OkOnly, Me.Text)
+        ' A file left open by a failed write is closed.
+        If Fno > 0 Then FileClose(Fno)
     End Sub
 	
     ''' <summary>

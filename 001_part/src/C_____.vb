@@ -1,8 +1,8 @@
 Imports PtnReplace
 
 ''' <summary>
-''' Settings dialog. Activated copies m設定 into the controls, and OK copies the controls back into
-''' m設定.
+''' Settings dialog. Each showing copies m設定 into the controls, and OK copies the controls back
+''' into m設定.
 ''' </summary>
 Friend Class C_置換設定
 	Inherits System.Windows.Forms.Form
@@ -103,16 +103,17 @@ Friend Class C_置換設定
 	End Sub
 	
 	Private Sub CB_キャンセル_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CB_キャンセル.Click
-		' Cancel leaves m設定 untouched. The next Activated puts the stored values back into the
+		' Cancel leaves m設定 untouched. The next showing puts the stored values back into the
 		' controls.
 		Close()
 	End Sub
 	
 	''' <summary>
-	''' Activated fires on every activation, not just the first show. Switching back from another
-	''' window therefore reloads every control from m設定 and drops edits not yet confirmed with OK.
+	''' Runs when the dialog is shown, not when it is activated again (as after the file dialog),
+	''' so edits not yet confirmed with OK stay.
 	''' </summary>
-	Private Sub C_置換設定_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Activated
+	Private Sub C_置換設定_VisibleChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.VisibleChanged
+        If Not Me.Visible Then Exit Sub
         If m設定.先頭 = True Then
 			Me.Ch_先頭考慮.CheckState = System.Windows.Forms.CheckState.Checked
 		Else
@@ -180,7 +181,7 @@ Friend Class C_置換設定
     End Sub
 
     ''' <summary>
-    ''' The controls show the reset values at the next Activated.
+    ''' The controls show the reset values at the next showing.
     ''' </summary>
     Public Sub 初期化()
         m設定.初期化()

@@ -67,7 +67,8 @@ Partial Friend Class A_メイン
         Me.Enabled = True
         Exit Sub
 GE_Rtn:
-        ' Re-enabled here so an error does not leave the window locked.
+        ' Re-enabled here so an error does not leave the window or the list locked.
+        LT_置換元ファイル一覧.Enabled = True
         Me.Enabled = True
         MsgBox("エラー情報：" & Err.Description, vbOKOnly, Me.Text)
     End Sub

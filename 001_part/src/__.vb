@@ -182,7 +182,7 @@ L0:
 #End Region
 
     ''' <summary>
-    ''' Does nothing when the current row is the last one.
+    ''' Does nothing when the current row is the last one or no row is selected.
     ''' </summary>
     Private Sub CB_条件一覧_下へ_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CB_条件一覧_下へ.Click
         Dim con_row_base As Integer
@@ -190,7 +190,7 @@ L0:
         Dim col As Integer
 
         con_row_base = 0
-        If FG_条件一覧.CurrentCell.RowIndex < FG_条件一覧.RowCount - 1 Then
+        If FG_条件一覧.SelectedCells.Count > 0 AndAlso FG_条件一覧.CurrentCell.RowIndex < FG_条件一覧.RowCount - 1 Then
             con_row_base = FG_条件一覧.SelectedCells.Item(0).RowIndex
 
             ' InsertCopy at base+2 puts the new row below the next one. Cell values are copied
@@ -274,7 +274,7 @@ L0:
         If FG_条件一覧.SelectedCells.Count > 0 Then
             con_row_base = FG_条件一覧.SelectedCells(0).RowIndex
 
-            If con_row_base >= 0 Or FG_条件一覧.Rows(con_row_base).Cells(0).Value & "" <> "" Then
+            If con_row_base >= 0 And FG_条件一覧.Rows(con_row_base).Cells(0).Value & "" <> "" Then
 
                 ' Keeps one empty row so the grid never has zero rows.
                 If FG_条件一覧.RowCount <= 1 Then
@@ -350,7 +350,7 @@ L0:
         処理Enabled(False)
 
 
-        con_row_base = FG_条件一覧.SelectedCells.Item(0).RowIndex
+        If FG_条件一覧.SelectedCells.Count > 0 Then con_row_base = FG_条件一覧.SelectedCells.Item(0).RowIndex
 
         For con_i = 0 To FG_条件一覧.RowCount - 1
             If FG_条件一覧.Rows(con_i).Cells(0).Value & "" <> "" And FG_条件一覧.Rows(con_i).Cells(1).Value & "" = "〆" Then
@@ -458,8 +458,8 @@ L1:
         Dim row As Integer
 
         con_row_base = 0
-        ' Does nothing for the first row.
-        If FG_条件一覧.SelectedCells.Item(0).RowIndex > 0 Then
+        ' Does nothing for the first row or when no row is selected.
+        If FG_条件一覧.SelectedCells.Count > 0 AndAlso FG_条件一覧.SelectedCells.Item(0).RowIndex > 0 Then
             con_row_base = FG_条件一覧.SelectedCells.Item(0).RowIndex
 
             ' The new row goes in at base-1 and pushes the original to base+1. Values are copied

@@ -294,8 +294,9 @@ Partial Friend Class A_メイン
         reader.Dispose()
         reader = Nothing
         ' Example: "A" CRLF "B" CRLF splits into three elements with UBound 2. strLIN(1) is "B",
-        ' so the count stays at 2 and rows 0 and 1 are loaded. An extra blank line before the end
-        ' lowers the count by one.
+        ' so the count stays at 2 and rows 0 and 1 are loaded. A last line without CRLF raises the
+        ' count by one, and an extra blank line before the end lowers it by one.
+        If Trim(strLIN(lngLINUpper)) <> "" Then lngLINUpper = lngLINUpper + 1
         If Trim(strLIN(lngLINUpper - 1)) = "" Then
             lngLINUpper = lngLINUpper - 1
         End If

@@ -74,8 +74,7 @@ Module modADOS
 	' | ファイル: modADOS.bas
 	' +--------------------------------------------------------------------+
 	Private Function ADOS_Encode(ByVal cset As String, ByRef strUni As String) As Byte()
-		' On any failure the error is traced and the function returns Nothing, so callers must be
-		' ready for a missing array.
+		' On any failure the error is traced and raised again to the caller.
 		On Error GoTo L0
         Dim stmEncode As ADODB.Stream = New ADODB.Stream
 		
@@ -107,6 +106,7 @@ L0:
 			stmEncode.Close()
 		End If
         stmEncode = Nothing
+		Err.Raise(Err.Number, , Err.Description)
 	End Function
 	
 	' +--------------------------------------------------------------------+
@@ -115,7 +115,7 @@ L0:
 	' | ファイル: modADOS.bas
 	' +--------------------------------------------------------------------+
 	Private Function ADOS_Decode(ByVal cset As String, ByRef bytIn() As Byte) As String
-		' On failure the error is traced and Nothing is returned instead of a string.
+		' On failure the error is traced and raised again to the caller.
 		On Error GoTo L0
         Dim stmEncode As ADODB.Stream = New ADODB.Stream
 		
@@ -138,5 +138,6 @@ L0:
 			stmEncode.Close()
 		End If
         stmEncode = Nothing
+		Err.Raise(Err.Number, , Err.Description)
 	End Function
 End Module

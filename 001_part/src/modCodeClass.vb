@@ -28,8 +28,7 @@ Class modCodeClass
         Dim bytBOM(1) As Byte
         bytBOM(0) = &HFF
         bytBOM(1) = &HFE
-        ' Every FF FE pair is dropped, at any byte offset, before the bytes are decoded as UTF-16
-        ' little-endian.
+        ' A leading FF FE is dropped before the bytes are decoded as UTF-16 little-endian.
         UNICODE_To_VbUnicode = System.Text.Encoding.GetEncoding("Unicode").GetString(CutBOM(bytCode, bytBOM))
     End Function
 
@@ -89,7 +88,7 @@ Class modCodeClass
         bytBOM(1) = &HBB
         bytBOM(2) = &HBF
 
-        ' Every EF BB BF run is removed, not only a leading one, before decoding.
+        ' A leading EF BB BF is removed before decoding.
         tmpCode = CutBOM(bytCode, bytBOM)
         UTF8_To_VbUnicode = ADOS_Decode_UTF8(tmpCode)
     End Function
@@ -113,8 +112,7 @@ Class modCodeClass
     End Function
 
     ''' <summary>
-    ''' Returns a copy of bytCode with every occurrence of BOM removed; empty input gives an empty
-    ''' array.
+    ''' Returns a copy of bytCode with a leading BOM removed; empty input gives an empty array.
     ''' </summary>
     Function CutBOM(ByRef bytCode() As Byte, ByRef BOM() As Byte) As Byte()
         Dim flgBOM As Boolean
@@ -128,8 +126,8 @@ Class modCodeClass
 
         For i = 0 To UBound(bytCode, 1)
             flgBOM = False
-            ' A match is tried only where the whole BOM still fits before the end of the data.
-            If i <= (UBound(bytCode, 1) - UBound(BOM, 1)) Then
+            ' A match is tried only at the start, where the whole BOM still fits in the data.
+            If i = 0 And i <= (UBound(bytCode, 1) - UBound(BOM, 1)) Then
                 For n = 0 To UBound(BOM, 1)
                     If bytCode(i + n) <> BOM(n) Then
                         Exit For

@@ -34,6 +34,8 @@ Module modJUDG_NET
     Function JudgeCode(ByRef bytCode() As Byte) As String
         '規定の文字コード
         JudgeCode = "SJIS"
+        ' Empty data has nothing to score (each score would divide 0 by 0), so it stays SJIS.
+        If UBound(bytCode) < 0 Then Exit Function
 
         ' The checks run in this order and the first confirmed result wins. Only the JIS, UNICODE
         ' and UTF8 checks return JUDGEFIX, and only through escape sequences or byte-order marks.
@@ -168,37 +170,37 @@ Module modJUDG_NET
             If bytCode(i) = &H1B Then
                 'エスケープシーケンス
                 If i <= UBound(bytCode) - 2 Then
-                    If bytCode(i + 1) = &H28& And bytCode(i + 1) <= &H42& Then
+                    If bytCode(i + 1) = &H28& And bytCode(i + 2) = &H42& Then
                         mode = JISMODE.asci
                         score += SingleByteWeight * 2 * 3
                         i += 2
                         If fixFlag Then Return JUDGEFIX
                     End If
-                    If bytCode(i + 1) = &H28& And bytCode(i + 1) <= &H4A Then
+                    If bytCode(i + 1) = &H28& And bytCode(i + 2) = &H4A Then
                         mode = JISMODE.roma
                         score += SingleByteWeight * 2 * 3
                         i += 2
                         If fixFlag Then Return JUDGEFIX
                     End If
-                    If bytCode(i + 1) = &H28& And bytCode(i + 1) <= &H49& Then
+                    If bytCode(i + 1) = &H28& And bytCode(i + 2) = &H49& Then
                         mode = JISMODE.kana
                         score += SingleByteWeight * 2 * 3
                         i += 2
                         If fixFlag Then Return JUDGEFIX
                     End If
-                    If bytCode(i + 1) = &H24& And bytCode(i + 1) <= &H40& Then
+                    If bytCode(i + 1) = &H24& And bytCode(i + 2) = &H40& Then
                         mode = JISMODE.kanO
                         score += SingleByteWeight * 2 * 3
                         i += 2
                         If fixFlag Then Return JUDGEFIX
                     End If
-                    If bytCode(i + 1) = &H24& And bytCode(i + 1) <= &H42& Then
+                    If bytCode(i + 1) = &H24& And bytCode(i + 2) = &H42& Then
                         mode = JISMODE.kanN
                         score += SingleByteWeight * 2 * 3
                         i += 2
                         If fixFlag Then Return JUDGEFIX
                     End If
-                    If bytCode(i + 1) = &H24& And bytCode(i + 1) <= &H44& Then
+                    If bytCode(i + 1) = &H24& And bytCode(i + 2) = &H44& Then
                         mode = JISMODE.kanH
                         score += SingleByteWeight * 2 * 3
                         i += 2
