@@ -43,7 +43,7 @@ Public Class ファイル検索テスト
         f.Ch_チェックのみ表示.Checked = True
         f.Ch_サブフォルダ.Checked = False
         ' FT_置換元 で Enter
-        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f.FT_置換元, {New KeyEventArgs(Keys.Return)})
+        画面操作.発生(f.FT_置換元, "OnKeyDown", New KeyEventArgs(Keys.Return))
         Assert.Equal({"a.txt"}, 一覧())
     End Sub
 

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' 条件一覧（ジョブ 14）。一覧は認証チェックの後ろにあるので、テストが P_条件一覧M と追加・更新ボタンを
 ''' 自分で表示する（PtnReplacePass.dll は作らない）。
@@ -33,7 +31,7 @@ Public Class 条件一覧テスト
     End Sub
 
     Private Sub 発生(名前 As String)
-        GetType(Control).GetMethod(名前, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(f.FG_条件一覧, {EventArgs.Empty})
+        画面操作.発生(f.FG_条件一覧, 名前, EventArgs.Empty)
     End Sub
 
     <Fact>

@@ -33,7 +33,7 @@ Public Class 画面テスト
                         c.FT_説明文.Text = "//x"
                         c.Ch_置換繰返し.Checked = True
                         ' ファイル選択ダイアログを閉じると設定画面がまた Activated になる
-                        GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+                        画面操作.発生(c, "OnActivated", EventArgs.Empty)
                         c.CB_OK.PerformClick()
                     End Sub
         f.CB_置換設定.PerformClick()

@@ -70,11 +70,16 @@ Public Class 画面操作
                         Dim a = 画面処理
                         画面処理 = Nothing
                         ' ウィンドウマネージャのない Xvfb では Activated が起きないので、起こしてから操作する
-                        GetType(Form).GetMethod("OnActivated", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(f, {EventArgs.Empty})
+                        発生(f, "OnActivated", EventArgs.Empty)
                         a(f)
                     End If
             End Select
         Next
+    End Sub
+
+    ''' <summary>コントロールの Protected な On～ を呼んで、そのイベントを起こす。</summary>
+    Friend Shared Sub 発生(c As Control, 名前 As String, e As EventArgs)
+        c.GetType().GetMethod(名前, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {e})
     End Sub
 
     Private Shared Function 項目(o As Object, 名前 As String) As Object
