@@ -1,6 +1,6 @@
 Imports System.IO
 
-''' <summary>ファイル検索（ジョブ 2）。</summary>
+''' <summary>ファイル検索。</summary>
 Public Class ファイル検索テスト
     Implements IDisposable
 

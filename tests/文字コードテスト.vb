@@ -1,7 +1,7 @@
 Imports System.IO
 Imports System.Text
 
-''' <summary>文字コード考慮（ジョブ 10）：置換したファイルは元の文字コードのまま。</summary>
+''' <summary>文字コード考慮：置換したファイルは元の文字コードのまま。</summary>
 Public Class 文字コードテスト
     Implements IDisposable
 

@@ -1,4 +1,4 @@
-''' <summary>置換方法と検出・置換条件の行（ジョブ 3、4）。</summary>
+''' <summary>置換方法と検出・置換条件の行。</summary>
 Public Class 条件テスト
     Implements IDisposable
 

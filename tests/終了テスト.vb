@@ -1,6 +1,6 @@
 Imports System.IO
 
-''' <summary>終了（ジョブ 11）。FormClosing は End するので、閉じる操作は子プロセスで行う。</summary>
+''' <summary>終了。FormClosing は End するので、閉じる操作は子プロセスで行う。</summary>
 Public Class 終了テスト
     Implements IDisposable
 

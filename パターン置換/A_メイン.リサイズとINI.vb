@@ -4,8 +4,6 @@ Imports PtnReplace
 Partial Class A_メイン
     Inherits System.Windows.Forms.Form
 
-    '#DOC_START INIファイル情報１１
-    '#DOC_END INIファイル情報１１
 
 
     Private Sub A_メイン_Resize(sender As Object, e As EventArgs) Handles Me.Resize
@@ -333,7 +331,6 @@ Partial Class A_メイン
 
     End Sub
 
-    '#DOC_START INIファイル読込１５
     Public Function INIファイル読込(ByVal IniFileName As String, ByRef sINI情報 As INI情報) As Boolean
         Dim buf As System.Text.StringBuilder
         Dim result As Integer
@@ -403,9 +400,7 @@ Exception1:
         Exit Function
 
     End Function
-    '#DOC_END INIファイル読込１５
 
-    '#DOC_START INIファイル書込２４
     'INI書込処理
     Public Function INIファイル書込(ByVal IniFileName As String, ByVal sINI情報 As INI情報) As Boolean
 
@@ -452,7 +447,6 @@ Exception1:
         Exit Function
 
     End Function
-    '#DOC_END INIファイル書込２４
 
     Public Structure INI情報
         ''' <summary>
