@@ -5,7 +5,6 @@ Imports System.Runtime.InteropServices
 Imports System.Text
 Imports Microsoft.VisualBasic.FileIO
 Imports PtnReplace.clsIniAccess
-Imports PtnReplace.clsClass
 Imports System.data.SqlClient
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _

@@ -335,7 +335,6 @@ Partial Class A_メイン
         Dim buf As System.Text.StringBuilder
         Dim result As Integer
 
-        Dim sTmp As String
         Dim sHeight As String
         Dim sWidth As String
 
@@ -349,7 +348,6 @@ Partial Class A_メイン
         On Error GoTo Exception1
         '左位置
         result = GetPrivateProfileString(INI_System, INI_Xpos, "", buf, buf.Capacity, IniFileName)
-        sTmp = buf.ToString()
         ' And evaluates both sides, so XmStrToDec also runs when the key is missing and the value
         ' is empty. If the test fails, AP_LEFT keeps the value it had on entry.
         If (buf.ToString() <> "") And (M_共通関数.XmStrToDec(buf.ToString()) >= 0) Then
@@ -357,7 +355,6 @@ Partial Class A_メイン
         End If
         '上位置
         result = GetPrivateProfileString(INI_System, INI_Ypos, "", buf, buf.Capacity, IniFileName)
-        sTmp = buf.ToString()
         ' Same rule as Xpos: the text is stored only when it is non-empty and converts to a value
         ' of 0 or more.
         If (buf.ToString() <> "") And (M_共通関数.XmStrToDec(buf.ToString()) >= 0) Then

@@ -378,7 +378,6 @@ Partial Friend Class A_メイン
 			Dim strINIファイル As String
 			Dim _FreeFileNo As Short
 			Dim str現在条件 As String
-			Dim excp As Exception
 			Dim excp1 As Exception
 			Dim 終了時チェック As Boolean
 			
