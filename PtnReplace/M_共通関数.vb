@@ -389,9 +389,7 @@ L0:
 
         Dim ii As Integer
         Dim p_strPattern As String
-        Dim 返り値 As String
 
-        返り値 = ""
         p_strPattern = ""
         If VB.UBound(C検出, 1) < 35 Then
             ReDim Preserve C検出(35)
@@ -409,8 +407,7 @@ L0:
         Next
 
 
-        返り値 = p_strPattern
-        Return 返り値
+        Return p_strPattern
 
 
     End Function

@@ -185,17 +185,17 @@ Err_Return:
                 Select Case strコード言語
 
                     Case "SJIS"
-                        T = CType(objNonCode.VbUnicode_To_SJIS(strRet), Byte())
+                        T = objNonCode.VbUnicode_To_SJIS(strRet)
                     Case "UNICODE"
-                        T = CType(objNonCode.VbUnicode_To_UNICODE(strRet, False), Byte())
+                        T = objNonCode.VbUnicode_To_UNICODE(strRet, False)
                     Case "JIS"
-                        T = CType(objNonCode.VbUnicode_To_JIS(strRet), Byte())
+                        T = objNonCode.VbUnicode_To_JIS(strRet)
                     Case "EUC"
-                        T = CType(objNonCode.VbUnicode_To_EUC(strRet), Byte())
+                        T = objNonCode.VbUnicode_To_EUC(strRet)
                     Case "UTF7"
-                        T = CType(objNonCode.VbUnicode_To_UTF7(strRet), Byte())
+                        T = objNonCode.VbUnicode_To_UTF7(strRet)
                     Case "UTF8"
-                        T = CType(objNonCode.VbUnicode_To_UTF8(strRet, False), Byte())
+                        T = objNonCode.VbUnicode_To_UTF8(strRet, False)
                 End Select
 
                 intFileNo = CShort(FreeFile())

@@ -156,10 +156,7 @@ Partial Friend Class A_メイン
 	''' embedded tab cannot split a field.
 	''' </summary>
 	Private Function 条件文字変換(ByRef str置換文字 As String) As String
-		Dim vst As String
-		
-		vst = Replace(str置換文字, vbTab, "<<#TAB>>")
-		条件文字変換 = vst
+		条件文字変換 = Replace(str置換文字, vbTab, "<<#TAB>>")
 		
 	End Function
 	
@@ -168,10 +165,7 @@ Partial Friend Class A_メイン
 	''' comes back as a tab.
 	''' </summary>
 	Private Function 条件文字復元(ByRef str置換文字 As String) As String
-		Dim vst As String
-		
-		vst = Replace(str置換文字, "<<#TAB>>", vbTab)
-		条件文字復元 = vst
+		条件文字復元 = Replace(str置換文字, "<<#TAB>>", vbTab)
 	End Function
 #End Region
 	

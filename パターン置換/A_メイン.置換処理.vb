@@ -35,7 +35,6 @@ Partial Friend Class A_メイン
         On Error GoTo Err_Renamed
         Dim i, n数, nLoop, r As Integer
         Dim strData, StrFile As String
-        Dim Ctlf As System.Windows.Forms.Control
         Dim blKaku As Boolean
 
         ' Every validation exit below returns 1 and runtime errors return 2. Reaching the end
@@ -52,7 +51,7 @@ Partial Friend Class A_メイン
         ' cases end here with 1.
         If r = 0 Then
             MsgBox("置換対象がありません。", , "mod置換処理")
-            Ctlf = FT_置換元 : Call XmSetFocus(Ctlf) : FT_置換元 = Ctlf
+            Call XmSetFocus(FT_置換元)
             Exit Function
         End If
 
@@ -99,7 +98,7 @@ Partial Friend Class A_メイン
         If blKaku Then
             MsgBox("置換内容が入力されていません。", , "mod置換処理")
             If lng個別複数 = 0 Then
-                Ctlf = CMB_置換方法 : Call XmSetFocus(Ctlf) : CMB_置換方法 = Ctlf
+                Call XmSetFocus(CMB_置換方法)
             End If
             Exit Function
         End If
@@ -110,7 +109,7 @@ Partial Friend Class A_メイン
                 MsgBox("検出条件が入力されていません。", , "mod置換処理")
                 P_正規表現.Enabled = True
                 If lng個別複数 = 0 Then
-                    Ctlf = FT_検出条件 : Call XmSetFocus(Ctlf) : FT_検出条件 = Ctlf
+                    Call XmSetFocus(FT_検出条件)
                 End If
                 Exit Function
             Else
@@ -119,7 +118,7 @@ Partial Friend Class A_メイン
                 GoTo 正規表現OK
 エラー2:
                 MsgBox("正規表現に不備があります。", , "mod置換処理")
-                Ctlf = FT_検出条件 : Call XmSetFocus(Ctlf) : FT_検出条件 = Ctlf
+                Call XmSetFocus(FT_検出条件)
                 Exit Function
 正規表現OK:
                 On Error GoTo Err_Renamed

@@ -355,7 +355,7 @@ Err_:
         Dim T検出文字(35) As String
 
         '正規表現
-        If (Xmコンボコード取得(CMB_置換方法.Text) & "") = CStr(CShort(3)) Then
+        If (Xmコンボコード取得(CMB_置換方法.Text) & "") = "3" Then
             ' This runs only when the code of the chosen replacement method is "3", the
             ' pattern-generation method. Appending "" turns a Nothing result into an empty string
             ' before the comparison.
