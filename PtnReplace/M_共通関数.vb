@@ -190,7 +190,7 @@ L0:
         Dim i_Len As Short
         For i_Len = 1 To Len(Moji)
             ' ひとつづつ変換
-            If VB.Mid(Moji, i_Len, 1) = Chr(0) Then
+            If VB.Mid(Moji, i_Len, 1) = vbNullChar Then
                 Mid(Moji, i_Len, 1) = Space(1)
             End If
         Next i_Len
@@ -278,8 +278,8 @@ L0:
                 ' 復帰したデフォルトフォルダをSelectフォルダに指定
                 MoveMemory(Buffer.Value, lpData, Len(Buffer.Value))             ' Copy the folder name into Buffer
                 wStr = Buffer.Value
-                If VB.InStr(wStr, Chr(0)) > 0 Then
-                    wStr = VB.Mid(wStr, 1, VB.InStr(wStr, Chr(0)) - 1)             ' End of the string
+                If VB.InStr(wStr, vbNullChar) > 0 Then
+                    wStr = VB.Mid(wStr, 1, VB.InStr(wStr, vbNullChar) - 1)             ' End of the string
                 End If
                 lngRet = SendMessage(hWnd, 1126, 1, wStr)                   ' BFFM_SETSELECTIONA
 

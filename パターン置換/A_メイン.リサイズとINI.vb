@@ -379,7 +379,7 @@ Partial Class A_メイン
         result = GetPrivateProfileString(INI_System, INI_ListViewFix, "", buf, buf.Capacity, IniFileName)
         ' Only the exact text "1" turns the option on. Any other value, including the empty string
         ' the writer stores when the box is unchecked, turns it off.
-        If buf.ToString() = "1" Then
+        If buf.ToString() = STR_True Then
             sINI情報.ListViewFix = True
         Else
             sINI情報.ListViewFix = False
@@ -424,7 +424,7 @@ Exception1:
         If CHK_一覧表示制御.Checked = True Then
             ' "1" is the only value the reader treats as on. Writing an empty string when the box
             ' is unchecked reads back as off.
-            sChekc = "1"
+            sChekc = STR_True
         Else
             sChekc = ""
         End If

@@ -90,7 +90,7 @@ Partial Friend Class A_メイン
         条件一覧追加 = 1
         ' Any runtime error below jumps to the handler, shows a message and returns 2.
         On Error GoTo 条件一覧追加_Err
-        Stg = Split(str内容, Chr(9))
+        Stg = Split(str内容, vbTab)
 
         If errNoFlg = False Then
             ' UBound below 87 means fewer than 88 fields. A saved row has 89 fields plus a
@@ -214,7 +214,7 @@ Partial Friend Class A_メイン
                     ' Loading renumbers the rows and leaves them unmarked.
                     For j = 2 To FG_条件一覧.ColumnCount - 1
                         内容 = 内容 & FG_条件一覧.Rows(i).Cells(j).Value & ""
-                        内容 = 内容 & Chr(9)
+                        内容 = 内容 & vbTab
                     Next
                 End If
             Next
@@ -476,7 +476,7 @@ Partial Friend Class A_メイン
 			不要文字 = ctl.Text
 			' Tab separates fields and CR/LF separates rows in the saved file, so free-text combo
 			' input must not contain them.
-			If InStr(不要文字, Chr(9)) > 0 Or InStr(不要文字, Chr(13)) > 0 Or InStr(不要文字, Chr(10)) > 0 Then
+			If InStr(不要文字, vbTab) > 0 Or InStr(不要文字, vbCr) > 0 Or InStr(不要文字, vbLf) > 0 Then
 				MsgBox("禁止文字が入力されています。")
 				On Error Resume Next
 				XmSetFocus(ctl)
@@ -490,7 +490,7 @@ Partial Friend Class A_メイン
 		テキストボックスチェック = False
 		不要文字 = ctl.Text
 		' Text boxes are checked only for CR and LF.
-		If InStr(不要文字, Chr(13)) > 0 Or InStr(不要文字, Chr(10)) > 0 Then
+		If InStr(不要文字, vbCr) > 0 Or InStr(不要文字, vbLf) > 0 Then
 			MsgBox("禁止文字が入力されています。")
 			On Error Resume Next
 			XmSetFocus(ctl)

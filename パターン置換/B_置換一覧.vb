@@ -33,7 +33,7 @@ Friend Class B_置換一覧
 
         '保存不要
         If FG_置換一覧.Rows.Item(0).Cells.Item(0).Value & "" = "" Then
-            MsgBox("パターン置換一覧がありません。" & vbCrLf & sFile, 48, Me.Text)
+            MsgBox("パターン置換一覧がありません。" & vbCrLf & sFile, MsgBoxStyle.Exclamation, Me.Text)
             Exit Sub
         End If
 
