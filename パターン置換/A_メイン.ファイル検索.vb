@@ -31,23 +31,23 @@ Partial Friend Class A_メイン
                 Do While (Ls_ファイル名 <> "")
                     If Not ((Ls_ファイル名 = ".") Or (Ls_ファイル名 = "..")) Then
                         If GetAttr(Ls_パス & Ls_ファイル名) And -1 Then
-                            Dim Lb_読込専用 As Boolean = False
+                            Dim Lb_対象ファイル As Boolean = False
                             ' True means the file passes the read-only filter: the filter is off,
                             ' or the file lacks the ReadOnly bit.
                             If Ch_読込専用は除く.CheckState = System.Windows.Forms.CheckState.Unchecked Or (Ch_読込専用は除く.CheckState = System.Windows.Forms.CheckState.Checked And (GetAttr(Ls_パス & Ls_ファイル名) And FileAttribute.ReadOnly) = 0) Then
-                                Lb_読込専用 = True
+                                Lb_対象ファイル = True
                             End If
 
                             Dim Ls_拡張子 As String
                             Ls_拡張子 = Xm拡張子チェック(FT_拡張子.Text, Ls_ファイル名)
                             ' With the option unchecked every file is listed; when checked, only
                             ' files with a matching extension that pass the read-only filter.
-                            If (Ch_チェックのみ表示.CheckState = System.Windows.Forms.CheckState.Unchecked Or Ls_拡張子 <> "") And (Ch_チェックのみ表示.CheckState = System.Windows.Forms.CheckState.Unchecked Or Lb_読込専用 = True) Then
+                            If (Ch_チェックのみ表示.CheckState = System.Windows.Forms.CheckState.Unchecked Or Ls_拡張子 <> "") And (Ch_チェックのみ表示.CheckState = System.Windows.Forms.CheckState.Unchecked Or Lb_対象ファイル = True) Then
                                 LT_置換元ファイル一覧.Items.Add(Ls_パス & Ls_ファイル名)
 
                                 ' A file is pre-checked only when it both matches an extension and
                                 ' passes the read-only filter.
-                                If Ls_拡張子 <> "" And Lb_読込専用 = True Then
+                                If Ls_拡張子 <> "" And Lb_対象ファイル = True Then
                                     Dim Li_チェック位置 As Integer = LT_置換元ファイル一覧.Items.Count() - 1
                                     LT_置換元ファイル一覧.SetItemChecked(Li_チェック位置, True)
                                 End If
@@ -58,8 +58,8 @@ Partial Friend Class A_メイン
                 Loop
                 If Ch_サブフォルダ.CheckState = System.Windows.Forms.CheckState.Checked Then
                     ' The loop ends with Ls_ファイル名 empty, so this is the folder path itself.
-                    Dim Ls_サブファイル名 As String = Ls_パス & Ls_ファイル名
-                    Me.XmFolderSearch(Ls_サブファイル名)
+                    Dim Ls_検索フォルダ As String = Ls_パス & Ls_ファイル名
+                    Me.XmFolderSearch(Ls_検索フォルダ)
                 End If
             End If
         End If

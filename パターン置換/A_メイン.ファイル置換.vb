@@ -248,8 +248,8 @@ Err_Exe:
     '============================================
     Public Function B置換一覧追加(ByVal strファイル名 As String, _
                         ByVal str行番号 As String, _
-                        ByVal str返還前内容 As String, _
-                        ByVal str返還後内容 As String) As Boolean
+                        ByVal str変換前内容 As String, _
+                        ByVal str変換後内容 As String) As Boolean
 
         On Error GoTo Err_Exe
 
@@ -270,8 +270,8 @@ Err_Exe:
         g置換一覧.FG_置換一覧.Rows(iIndex - 1).Cells(0).Value = iIndex
         g置換一覧.FG_置換一覧.Rows(iIndex - 1).Cells(1).Value = strファイル名                    'ファイル名
         g置換一覧.FG_置換一覧.Rows(iIndex - 1).Cells(2).Value = str行番号                       '行番号
-        g置換一覧.FG_置換一覧.Rows(iIndex - 1).Cells(3).Value = str返還前内容                     '変換前
-        g置換一覧.FG_置換一覧.Rows(iIndex - 1).Cells(4).Value = str返還後内容                      '変換後
+        g置換一覧.FG_置換一覧.Rows(iIndex - 1).Cells(3).Value = str変換前内容                     '変換前
+        g置換一覧.FG_置換一覧.Rows(iIndex - 1).Cells(4).Value = str変換後内容                      '変換後
 
         g置換一覧.FG_置換一覧.Refresh()
         Return True

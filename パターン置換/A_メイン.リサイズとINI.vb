@@ -413,7 +413,7 @@ Exception1:
 
         End If
         Dim result As Integer
-        Dim sChekc As String
+        Dim sCheck As String
         ' Only ConListDefFile and ListViewFix are written below. Position and size are not saved
         ' by this function.
         INIファイル書込 = False
@@ -424,11 +424,11 @@ Exception1:
         If CHK_一覧表示制御.Checked = True Then
             ' "1" is the only value the reader treats as on. Writing an empty string when the box
             ' is unchecked reads back as off.
-            sChekc = STR_True
+            sCheck = STR_True
         Else
-            sChekc = ""
+            sCheck = ""
         End If
-        result = WritePrivateProfileString(INI_System, INI_ListViewFix, sChekc, IniFileName)
+        result = WritePrivateProfileString(INI_System, INI_ListViewFix, sCheck, IniFileName)
         ' WritePrivateProfileString reports failure through its return value rather than an error.
         ' Because result is not checked, a failed write still returns True.
         INIファイル書込 = True

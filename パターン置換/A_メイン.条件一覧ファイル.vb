@@ -246,7 +246,7 @@ Partial Friend Class A_メイン
         Dim str読込内容 As String
         Dim i, rng, lngLINUpper As Integer
         Dim strLIN() As String
-        Dim 条件一覧読込Err As String = ""
+        Dim 読込先 As String = ""
         On Error GoTo 条件一覧読込_Err
 
 
@@ -271,20 +271,20 @@ Partial Friend Class A_メイン
         End If
 
         If Err.Number = 0 Then
-            条件一覧読込Err = Trim(FCGX_OUTOpen.FileName)
+            読込先 = Trim(FCGX_OUTOpen.FileName)
         ElseIf Err.Number = 32755 Then
             On Error GoTo 0
             Exit Sub
         End If
 
 
-        If 条件一覧読込Err = "" Then
+        If 読込先 = "" Then
             Exit Sub
         End If
         On Error GoTo 条件一覧読込_Err
 
         ' The file is read with the system ANSI code page given by Encoding.Default.
-        Dim reader As New System.IO.StreamReader(条件一覧読込Err, System.Text.Encoding.Default)
+        Dim reader As New System.IO.StreamReader(読込先, System.Text.Encoding.Default)
         Dim readText As String = reader.ReadToEnd()
         ReDim strLIN(0)
         strLIN = Split(readText, vbCrLf)
