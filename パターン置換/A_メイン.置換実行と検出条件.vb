@@ -13,10 +13,10 @@ Partial Friend Class A_メイン
         Dim alngCnt, lngCnt As Integer
         ' Sized 35, so indexes run 0 to 35. The conditions use slots 1 to 35, and slot 0 is left
         ' unused.
-        Dim strItem(35) As String
         Dim T検出文字(35) As String
         Dim C検出(35) As String
-        Dim 文字コード(35) As Short
+        Dim C置換(35) As String
+        Dim Ind置換(35) As Short
         Dim strCond As String = ""
         Dim intRtn As Integer
         Dim bln文字コード考慮 As Boolean
@@ -51,7 +51,7 @@ Partial Friend Class A_メイン
 
         '条件データ取得
         '検出はコード値を設定
-        条件データ設定(varCnd, strItem, T検出文字, C検出, 文字コード)
+        条件データ設定(varCnd, T検出文字, C検出, C置換, Ind置換)
 
         '設定から文字コード考慮取得
         If (Ch_文字コード考慮全体.CheckState = CheckState.Checked) Then
@@ -66,7 +66,7 @@ Partial Friend Class A_メイン
 
         ' The output index and the check state are narrowed to Short. The check state gives 0 for
         ' unchecked, 1 for checked and 2 for indeterminate.
-        intRtn = mod置換処理(alngCnt, lngCnt, 0, gblStop, CType(SST_出力.SelectedIndex, Short), LT_置換元ファイル一覧.Items.Count, CType(Ch_チェックそのまま.CheckState, Short), strItem, T検出文字, C検出, 文字コード, g置換方法, FT_検出条件.Text, bln文字コード考慮, g置換設定.設定)
+        intRtn = mod置換処理(alngCnt, lngCnt, 0, gblStop, CType(SST_出力.SelectedIndex, Short), LT_置換元ファイル一覧.Items.Count, CType(Ch_チェックそのまま.CheckState, Short), T検出文字, C検出, C置換, Ind置換, g置換方法, FT_検出条件.Text, bln文字コード考慮, g置換設定.設定)
 
         ' A nonzero result skips every completion message, but the controls are still enabled
         ' again at TERMINATE.
@@ -371,10 +371,10 @@ Err_:
             End If
 
             '検出文字、条件取得
-            検出条件取得(C検出, T検出文字)
+            検出条件取得(T検出文字, C検出)
 
             '検出定義文字列生成（必須:1）
-            FT_検出条件.Text = str検出条件 & Xm正規表現用文字列生成(T検出文字, C検出, 1)
+            FT_検出条件.Text = str検出条件 & Xm正規表現用文字列生成(C検出, T検出文字, 1)
         End If
 
         '置換コンボボックスの再作成
